@@ -2,7 +2,7 @@ Public Class frmmusicplayer
     Dim play As Integer = 0
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName
         txttitel.Text = System.IO.Path.GetFileName(lstvisible.SelectedItem)
     End Sub
@@ -17,6 +17,8 @@ Public Class frmmusicplayer
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdback.Click
         Try
+            ' Index -1 only clears the selection and does not throw, so the first entry is checked here.
+            If ListBox1.SelectedIndex < 1 Then MsgBox("There is no song!") : Exit Sub
             ListBox1.SelectedIndex -= 1
             lstvisible.SelectedIndex -= 1
 
@@ -58,8 +60,9 @@ Public Class frmmusicplayer
         For Each remotepath In OpenFileDialog1.FileNames
             ListBox1.Items.Add(remotepath)
         Next
-        lstvisible.SelectedIndex = 0
-        ListBox1.SelectedIndex = 0
+        ' Select the first added file, which cmdAdd then plays.
+        lstvisible.SelectedIndex = lstvisible.Items.Count - OpenFileDialog1.FileNames.Length
+        ListBox1.SelectedIndex = ListBox1.Items.Count - OpenFileDialog1.FileNames.Length
     End Sub
 
 
@@ -112,14 +115,14 @@ Public Class frmmusicplayer
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmddelete.Click
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
-        If play = 1 And AxWindowsMediaPlayer1.currentMedia.name = ListBox1.SelectedItem Then
+        If play = 1 AndAlso AxWindowsMediaPlayer1.currentMedia.name = ListBox1.SelectedItem Then
             Try
                 AxWindowsMediaPlayer1.Ctlcontrols.stop()
-                ListBox1.Items.Remove(ListBox1.SelectedItem)
+                ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
                 ' The string is converted to Integer. If the list is now empty, index 0 throws and
                 ' the catch selects -1 instead.
                 ListBox1.SelectedIndex = "0"
-                lstvisible.Items.Remove(lstvisible.SelectedItem)
+                lstvisible.Items.RemoveAt(lstvisible.SelectedIndex)
                 lstvisible.SelectedIndex = "0"
             Catch ex As Exception
                 ListBox1.Items.Remove(ListBox1.SelectedItem)
@@ -129,9 +132,9 @@ Public Class frmmusicplayer
             End Try
         Else
             Try
-                ListBox1.Items.Remove(ListBox1.SelectedItem)
+                ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
                 ListBox1.SelectedIndex = "0"
-                lstvisible.Items.Remove(lstvisible.SelectedItem)
+                lstvisible.Items.RemoveAt(lstvisible.SelectedIndex)
                 lstvisible.SelectedIndex = "0"
 
             Catch ex As Exception

@@ -9,21 +9,22 @@ Namespace Global.AxWMPLib
 
         Private mediaUrl As String = ""
         Public Property OcxState As System.Windows.Forms.AxHost.State
-        Public ReadOnly Property currentMedia As New Media("")
+        ' Nothing while no file is loaded.
+        Public ReadOnly Property currentMedia As Media
         Public ReadOnly Property Ctlcontrols As New PlayerControls(Me)
         Public ReadOnly Property settings As New Settings
         Public ReadOnly Property currentPlaylist As New Playlist
 
-        ' Setting URL loads that file and plays it from the start.
+        ' Setting URL loads that file and plays it from the start; an empty URL unloads it.
         Public Property URL As String
             Get
                 Return mediaUrl
             End Get
             Set(ByVal value As String)
                 mediaUrl = If(value, "")
-                _currentMedia = New Media(mediaUrl)
+                _currentMedia = If(mediaUrl = "", Nothing, New Media(mediaUrl))
                 currentPlaylist.items.Clear()
-                currentPlaylist.items.Add(_currentMedia)
+                If mediaUrl <> "" Then currentPlaylist.items.Add(_currentMedia)
                 Ctlcontrols.stop()
                 If mediaUrl <> "" Then Ctlcontrols.play()
             End Set
@@ -37,11 +38,10 @@ Namespace Global.AxWMPLib
     End Class
 
     Public Class Media
-        Public ReadOnly name As String = ""
+        Public ReadOnly name As String
         Public ReadOnly duration As Double
 
         Public Sub New(ByVal url As String)
-            If url = "" Then Return
             name = System.IO.Path.GetFileNameWithoutExtension(url)
             Try
                 Using file = TagLib.File.Create(url)
@@ -90,17 +90,22 @@ Namespace Global.AxWMPLib
         Public Property currentPosition As Double
             Get
                 Dim position = offset + clock.Elapsed.TotalSeconds
-                If clock.IsRunning And position >= player.currentMedia.duration Then
+                If clock.IsRunning And position >= length() Then
                     [stop]()
                     Return 0
                 End If
                 Return position
             End Get
             Set(ByVal value As Double)
-                offset = Math.Max(0, Math.Min(value, player.currentMedia.duration))
+                offset = Math.Max(0, Math.Min(value, length()))
                 If clock.IsRunning Then clock.Restart()
             End Set
         End Property
+
+        ' The loaded file's length, or 0 while none is loaded.
+        Private Function length() As Double
+            Return If(player.currentMedia Is Nothing, 0, player.currentMedia.duration)
+        End Function
 
         Public ReadOnly Property currentPositionString As String
             Get

@@ -36,12 +36,13 @@ Public Class PlayerTests
     End Function
 
     ' Answers the modal windows that the form opens, so that no test hangs: Mono's Add Music dialog
-    ' gets the picked files, and a message box is closed and its text kept.
+    ' gets the picked files, or is cancelled when there are none, and a message box is closed and its
+    ' text kept.
     Private Sub Answer()
         Dim names As ComboBox = Hidden(form.OpenFileDialog1, GetType(FileDialog), "fileNameComboBox")
         If names.Visible Then
             names.Text = picks
-            CType(Hidden(form.OpenFileDialog1, GetType(FileDialog), "openSaveButton"), Button).PerformClick()
+            CType(Hidden(form.OpenFileDialog1, GetType(FileDialog), If(picks = "", "cancelButton", "openSaveButton")), Button).PerformClick()
         End If
         For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
             message = Hidden(box, box.GetType(), "msgbox_text")
@@ -102,6 +103,15 @@ Public Class PlayerTests
         Assert.Equal("Now Playing: first.mp3", form.Text)
         Assert.Equal("first.mp3", form.txttitel.Text)
         Assert.Equal(first, player.URL)
+        AddMusic(second)
+        Assert.Equal({2, 2}, {form.lstvisible.SelectedIndex, form.ListBox1.SelectedIndex})
+        Assert.Equal("Now Playing: second.mp3", form.Text)
+        Assert.Equal("second.mp3", form.txttitel.Text)
+        Assert.Equal(second, player.URL)
+        form.lstvisible.SelectedIndex = 0
+        AddMusic()
+        Assert.Equal(3, form.lstvisible.Items.Count)
+        Assert.Equal(first, player.URL)
     End Sub
 
     <Fact>
@@ -136,10 +146,9 @@ Public Class PlayerTests
         form.cmdback.PerformClick()
         Assert.Equal({0, 0}, {form.lstvisible.SelectedIndex, form.ListBox1.SelectedIndex})
         Assert.Equal(first, player.URL)
-        Assert.Equal("There is no song!", MessageOf(Sub()
-                                                         form.cmdback.PerformClick()
-                                                         form.cmdback.PerformClick()
-                                                     End Sub))
+        Assert.Equal("There is no song!", MessageOf(AddressOf form.cmdback.PerformClick))
+        Assert.Equal({0, 0}, {form.lstvisible.SelectedIndex, form.ListBox1.SelectedIndex})
+        Assert.Equal(first, player.URL)
     End Sub
 
     <Fact>
@@ -177,12 +186,16 @@ Public Class PlayerTests
     <Fact>
     Public Sub DeleteRemovesTheSelectedEntry()
         form.cmddelete.PerformClick()
-        AddMusic(first, second)
-        form.lstvisible.SelectedIndex = 1
+        ' The same name from another folder.
+        Dim other = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(AppContext.BaseDirectory, "data", "other")).FullName, "first.mp3")
+        IO.File.Copy(first, other, True)
+        AddMusic(first, second, other)
+        form.lstvisible.SelectedIndex = 2
         form.cmddelete.PerformClick()
-        Assert.Equal({"first.mp3"}, form.lstvisible.Items.Cast(Of String))
-        Assert.Equal({first}, form.ListBox1.Items.Cast(Of String))
+        Assert.Equal({"first.mp3", "second.mp3"}, form.lstvisible.Items.Cast(Of String))
+        Assert.Equal({first, second}, form.ListBox1.Items.Cast(Of String))
         Assert.Equal({0, 0}, {form.lstvisible.SelectedIndex, form.ListBox1.SelectedIndex})
+        form.cmddelete.PerformClick()
         form.cmddelete.PerformClick()
         Assert.Empty(form.lstvisible.Items)
         Assert.Empty(form.ListBox1.Items)
