@@ -22,11 +22,13 @@ Namespace Global.AxWMPLib
             End Get
             Set(ByVal value As String)
                 mediaUrl = If(value, "")
-                _currentMedia = If(mediaUrl = "", Nothing, New Media(mediaUrl))
+                _currentMedia = Nothing
                 currentPlaylist.items.Clear()
-                If mediaUrl <> "" Then currentPlaylist.items.Add(_currentMedia)
                 Ctlcontrols.stop()
-                If mediaUrl <> "" Then Ctlcontrols.play()
+                If mediaUrl = "" Then Return
+                _currentMedia = New Media(mediaUrl)
+                currentPlaylist.items.Add(_currentMedia)
+                Ctlcontrols.play()
             End Set
         End Property
 
