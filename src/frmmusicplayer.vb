@@ -1,21 +1,21 @@
 Public Class frmmusicplayer
     Dim play As Integer = 0
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
+    Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
         If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName
         txttitel.Text = System.IO.Path.GetFileName(lstvisible.SelectedItem)
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdplay.Click
+    Private Sub cmdplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdplay.Click
         AxWindowsMediaPlayer1.Ctlcontrols.play()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdstop.Click
+    Private Sub cmdstop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdstop.Click
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdback.Click
+    Private Sub cmdback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdback.Click
         Try
             ' Index -1 only clears the selection and does not throw, so the first entry is checked here.
             If ListBox1.SelectedIndex < 1 Then MsgBox("There is no song!") : Exit Sub
@@ -32,7 +32,7 @@ Public Class frmmusicplayer
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdnext.Click
+    Private Sub cmdnext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdnext.Click
         Try
             ' Moving past the last entry throws from the SelectedIndex setter, and the catch below
             ' reports it.
@@ -105,15 +105,15 @@ Public Class frmmusicplayer
 
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdpause.Click
+    Private Sub cmdpause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdpause.Click
         AxWindowsMediaPlayer1.Ctlcontrols.pause()
     End Sub
 
-    Private Sub TrackBar2_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hsbtime.Scroll
+    Private Sub hsbtime_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hsbtime.Scroll
         AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = hsbtime.Value
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmddelete.Click
+    Private Sub cmddelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmddelete.Click
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
         If play = 1 AndAlso AxWindowsMediaPlayer1.currentMedia.name = ListBox1.SelectedItem Then
             Try
@@ -147,13 +147,13 @@ Public Class frmmusicplayer
 
     End Sub
 
-    Private Sub HScrollBar1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles hsbvol.Scroll
+    Private Sub hsbvol_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles hsbvol.Scroll
         ' LargeChange is 1, so the bar can reach 100.
         AxWindowsMediaPlayer1.settings.volume = hsbvol.Value
         lblvol.Text = "Volume: " & hsbvol.Value
     End Sub
 
-    Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstvisible.SelectedIndexChanged
+    Private Sub lstvisible_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstvisible.SelectedIndexChanged
         Me.Text = "Now Playing: " & lstvisible.SelectedItem
         ' The hidden ListBox1 holds the full paths. Copying the index here is what turns a visible
         ' name into a playable path.
@@ -162,13 +162,13 @@ Public Class frmmusicplayer
         txttitel.Text = System.IO.Path.GetFileName(ListBox1.SelectedItem)
     End Sub
 
-    Private Sub HScrollBar2_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles hsbbalance.Scroll
+    Private Sub hsbbalance_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles hsbbalance.Scroll
         ' The bar runs from -100 to 100, from full left to full right.
         AxWindowsMediaPlayer1.settings.balance = hsbbalance.Value
         lblbalance.Text = "Balance Left\Right " & hsbbalance.Value
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdclear.Click
+    Private Sub cmdclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdclear.Click
 
 
         ' Text is empty when nothing is selected or the list holds no items.
@@ -184,7 +184,7 @@ Public Class frmmusicplayer
     End Sub
 
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdclose.Click
+    Private Sub cmdclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdclose.Click
         Close()
     End Sub
 End Class
