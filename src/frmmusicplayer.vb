@@ -57,8 +57,8 @@ Public Class frmmusicplayer
         For Each dateiname In OpenFileDialog1.FileNames
             lstvisible.Items.Add(System.IO.Path.GetFileName(dateiname))
         Next
-        For Each remotepath In OpenFileDialog1.FileNames
-            ListBox1.Items.Add(remotepath)
+        For Each dateipfad In OpenFileDialog1.FileNames
+            ListBox1.Items.Add(dateipfad)
         Next
         ' Select the first added file, which cmdAdd then plays.
         lstvisible.SelectedIndex = lstvisible.Items.Count - OpenFileDialog1.FileNames.Length
