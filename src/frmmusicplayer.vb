@@ -119,29 +119,28 @@ Public Class frmmusicplayer
             Try
                 AxWindowsMediaPlayer1.Ctlcontrols.stop()
                 ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
-                ' The string is converted to Integer. If the list is now empty, index 0 throws and
-                ' the catch selects -1 instead.
-                ListBox1.SelectedIndex = "0"
+                ' If the list is now empty, index 0 throws and the catch selects -1 instead.
+                ListBox1.SelectedIndex = 0
                 lstvisible.Items.RemoveAt(lstvisible.SelectedIndex)
-                lstvisible.SelectedIndex = "0"
+                lstvisible.SelectedIndex = 0
             Catch ex As Exception
                 ListBox1.Items.Remove(ListBox1.SelectedItem)
-                ListBox1.SelectedIndex = "-1"
+                ListBox1.SelectedIndex = -1
                 lstvisible.Items.Remove(lstvisible.SelectedItem)
-                lstvisible.SelectedIndex = "-1"
+                lstvisible.SelectedIndex = -1
             End Try
         Else
             Try
                 ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
-                ListBox1.SelectedIndex = "0"
+                ListBox1.SelectedIndex = 0
                 lstvisible.Items.RemoveAt(lstvisible.SelectedIndex)
-                lstvisible.SelectedIndex = "0"
+                lstvisible.SelectedIndex = 0
 
             Catch ex As Exception
                 ListBox1.Items.Remove(ListBox1.SelectedItem)
-                ListBox1.SelectedIndex = "-1"
+                ListBox1.SelectedIndex = -1
                 lstvisible.Items.Remove(lstvisible.SelectedItem)
-                lstvisible.SelectedIndex = "-1"
+                lstvisible.SelectedIndex = -1
             End Try
         End If
 
